@@ -226,5 +226,20 @@ Public Class Helper
         oNewValue.Replace(vbLf, " ")
         Return oNewValue.ToString()
     End Function
+
+    ''' <summary>
+    ''' Encrypts the password with AES, key and IV both the 16 bytes of the Guid given as key, so
+    ''' that only the service that issued that Guid can read it. Returns hexadecimal text, which
+    ''' needs no escaping in a query string.
+    ''' </summary>
+    Public Shared Function EncryptPassword(key As String, password As String) As String
+        Dim keyBytes As Byte() = New Guid(key).ToByteArray()
+        Using aes As System.Security.Cryptography.Aes = System.Security.Cryptography.Aes.Create()
+            Using encryptor = aes.CreateEncryptor(keyBytes, keyBytes)
+                Dim passwordBytes As Byte() = Encoding.UTF8.GetBytes(password)
+                Return Convert.ToHexString(encryptor.TransformFinalBlock(passwordBytes, 0, passwordBytes.Length))
+            End Using
+        End Using
+    End Function
 End Class
 End Namespace
