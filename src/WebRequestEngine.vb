@@ -693,7 +693,7 @@ Public Class WebRequestEngine
             Catch ex As NotSupportedException
                 LoggerWriteXMLData.Error(String.Format("CallMessage - Create Request: The request scheme specified in requestUriString has not been registered. URI: {0}. Error Message: {1}", sLogUri, ex.Message))
                 Throw
-            Catch ex As Security.SecurityException
+            Catch ex As System.Security.SecurityException
                 LoggerWriteXMLData.Error(String.Format("CallMessage - Create Request: The caller does not have permission to connect to the requested URI or a URI that the request is redirected to. URI: {0}. Error Message: {1}", sLogUri, ex.Message))
                 Throw
             Catch ex As System.UriFormatException
@@ -871,7 +871,7 @@ Public Class WebRequestEngine
             Catch ex As NotSupportedException
                 LoggerWriteXMLData.Error(String.Format("CallMessage - Create Request: The request scheme specified in requestUriString has not been registered. URI: {0}. Error Message: {1}", Uri, ex.Message))
                 Throw
-            Catch ex As Security.SecurityException
+            Catch ex As System.Security.SecurityException
                 LoggerWriteXMLData.Error(String.Format("CallMessage - Create Request: The caller does not have permission to connect to the requested URI or a URI that the request is redirected to. URI: {0}. Error Message: {1}", Uri, ex.Message))
                 Throw
             Catch ex As System.UriFormatException
