@@ -47,7 +47,8 @@ Public Class PSAInvoice
     End Sub
 
     ''' <summary>
-    ''' The Transaction table.
+    ''' The Transaction table. The two flags that the engine sets only when it finds a fault,
+    ''' IsPaymentTermNotFound and hasDuplicateCustomer, start False.
     ''' </summary>
     Public Class TransactionDataTable
         Inherits Global.System.Data.TypedTableBase(Of TransactionRow)
@@ -196,8 +197,10 @@ Public Class PSAInvoice
             Me.columnIsDocumentNumberTruncated = New Global.System.Data.DataColumn("IsDocumentNumberTruncated", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnIsDocumentNumberTruncated)
             Me.columnIsPaymentTermNotFound = New Global.System.Data.DataColumn("IsPaymentTermNotFound", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnIsPaymentTermNotFound.DefaultValue = CType(false,Boolean)
             MyBase.Columns.Add(Me.columnIsPaymentTermNotFound)
             Me.columnhasDuplicateCustomer = New Global.System.Data.DataColumn("hasDuplicateCustomer", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnhasDuplicateCustomer.DefaultValue = CType(false,Boolean)
             MyBase.Columns.Add(Me.columnhasDuplicateCustomer)
             Me.columnIsValid = New Global.System.Data.DataColumn("IsValid", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnIsValid)
