@@ -4,23 +4,17 @@
 ''' swapped in through LoadFromPath.
 ''' </summary>
 Public Class ConversionRuleTests
-    Implements IDisposable
-
-    Private ReadOnly _standIn As New StandIn()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        _standIn.Dispose()
-    End Sub
+    Inherits StandInTest
 
     <Fact>
     Public Sub CardIdsAndDocumentNumbers_AreCutOnlyWhenAsked_ButExpenseNumbersAlways()
-        Dim engine As WebRequestEngine = _standIn.NewEngine()
+        Dim engine As WebRequestEngine = NewEngine()
         engine.IsTruncateCardId = True
         engine.IsTruncateInvoiceNumber = True
         engine.IsTruncatePurchaseNumber = True
         engine.SupplierCardPrefix = "S-"
-        Dim cut As Batch = _standIn.CreateBatch(engine, "rules.xml")
-        Dim kept As Batch = _standIn.CreateBatch(_standIn.NewEngine(), "rules.xml")
+        Dim cut As Batch = CreateBatch(engine, "rules.xml")
+        Dim kept As Batch = CreateBatch(NewEngine(), "rules.xml")
 
         Dim invoice As PSAInvoice.TransactionRow = cut.InvoiceDataset.Transaction(0)
         Assert.Equal("INV-0001", invoice.DocumentNumber)
@@ -45,8 +39,8 @@ Public Class ConversionRuleTests
 
     <Fact>
     Public Sub CustomersSharingAName_GetKeyNamesWithAccountAndPosition()
-        Dim invoices As PSAInvoice = _standIn.CreateBatch(_standIn.NewEngine()).InvoiceDataset
-        Dim sharedNames As PSAInvoice = _standIn.CreateBatch(_standIn.NewEngine(), "rules.xml").InvoiceDataset
+        Dim invoices As PSAInvoice = CreateBatch(NewEngine()).InvoiceDataset
+        Dim sharedNames As PSAInvoice = CreateBatch(NewEngine(), "rules.xml").InvoiceDataset
 
         Assert.Equal({"Acme Ltd-ACME020", "Blue Sky Pty1"}, invoices.Transaction.Select(Function(row) row("KeyName").ToString()))
         Assert.Equal({"Acme Ltd-ACME020", "Blue Sky Pty1"}, invoices.Customer.Select(Function(row) row("KeyName").ToString()))
@@ -58,7 +52,7 @@ Public Class ConversionRuleTests
 
     <Fact>
     Public Sub ZeroTotalReLines_AreDropped_AndAnInvoiceWithNoLinesLeft()
-        Dim invoices As PSAInvoice = _standIn.CreateBatch(_standIn.NewEngine()).InvoiceDataset
+        Dim invoices As PSAInvoice = CreateBatch(NewEngine()).InvoiceDataset
 
         Assert.DoesNotContain(invoices.TransactionDetail, Function(row) row.GLTypeID = "RE")
         Assert.DoesNotContain(invoices.Transaction, Function(row) row.DocumentNumber = "427")
@@ -67,22 +61,22 @@ Public Class ConversionRuleTests
 
     <Fact>
     Public Sub PaymentTerms_AreMatchedAgainstTheMappingList()
-        Dim engine As WebRequestEngine = _standIn.NewEngine()
+        Dim engine As WebRequestEngine = NewEngine()
         engine.IsUsePaymentTerm = True
         engine.PaymentTermMappingLists = New ArrayList({New String() {"30 days", "Net 30"}})
 
-        Dim invoices As PSAInvoice = _standIn.CreateBatch(engine, "rules.xml").InvoiceDataset
+        Dim invoices As PSAInvoice = CreateBatch(engine, "rules.xml").InvoiceDataset
 
         Assert.False(invoices.Transaction(0).IsPaymentTermNotFound)
         Assert.True(invoices.Transaction(1).IsPaymentTermNotFound)
         Assert.False(invoices.Transaction(1).IsValid)
-        Assert.False(_standIn.CreateBatch(_standIn.NewEngine(), "rules.xml").InvoiceDataset.Transaction(1).IsPaymentTermNotFound)
+        Assert.False(CreateBatch(NewEngine(), "rules.xml").InvoiceDataset.Transaction(1).IsPaymentTermNotFound)
     End Sub
 
     <Fact>
     Public Sub ExpenseBills_AndExpenseReports_FillDifferentTables()
-        Dim bills As PSAExpense = _standIn.CreateBatch(_standIn.NewEngine(), "rules.xml").ExpenseDataset
-        Dim reports As PSAExpense = _standIn.CreateBatch(_standIn.NewEngine()).ExpenseDataset
+        Dim bills As PSAExpense = CreateBatch(NewEngine(), "rules.xml").ExpenseDataset
+        Dim reports As PSAExpense = CreateBatch(NewEngine()).ExpenseDataset
 
         Assert.Equal(0, bills.Expense.Count)
         Assert.Equal("Jane Smith", bills.ExpenseTransaction(0).VendorName)
@@ -105,7 +99,7 @@ Public Class ConversionRuleTests
 
     <Fact>
     Public Sub PurchaseNodesOfOneDocument_AreMerged_WithTheirFreight()
-        Dim purchases As PSAInventory = _standIn.CreateBatch(_standIn.NewEngine()).InventoryDataset
+        Dim purchases As PSAInventory = CreateBatch(NewEngine()).InventoryDataset
 
         Dim purchase As PSAInventory.PurchaseTransactionRow = purchases.PurchaseTransaction.Single()
         Assert.Equal(325D, purchase.Total)
@@ -120,26 +114,26 @@ Public Class ConversionRuleTests
 
     <Fact>
     Public Sub JobNumbers_FollowJobNumberFormat()
-        Dim engine As WebRequestEngine = _standIn.NewEngine()
+        Dim engine As WebRequestEngine = NewEngine()
         engine.JobNumberFormat = "{SupplierCardPrefix}{ProjectName}/{JobNumber}{NoSuchColumn}"
         engine.ProjectNameDelimiter = " - "
         engine.SupplierCardPrefix = "S-"
 
-        Dim batch As Batch = _standIn.CreateBatch(engine)
+        Dim batch As Batch = CreateBatch(engine)
 
         Assert.Equal({"Website rebuild/J100", "Website rebuild/", "Support/J200", "Support/J200"}, batch.InvoiceDataset.TransactionDetail.Select(Function(row) row.JobNumber))
         Assert.Equal("S-Website rebuild/J100", batch.InventoryDataset.PurchaseDetail(0).JobNumber)
         Assert.Equal("S-/J100", batch.ExpenseDataset.Offset(0).JobNumber)
-        Assert.Equal("J100", _standIn.CreateBatch(_standIn.NewEngine()).InvoiceDataset.TransactionDetail(0).JobNumber)
+        Assert.Equal("J100", CreateBatch(NewEngine()).InvoiceDataset.TransactionDetail(0).JobNumber)
     End Sub
 
     <Fact>
     Public Sub ItemNumbersAndQuantities_AreMadeFitForTheAccountingSystem()
-        Dim engine As WebRequestEngine = _standIn.NewEngine()
+        Dim engine As WebRequestEngine = NewEngine()
         engine.ItemID = "DEFAULT"
         engine.InvoiceSummaryOnly = "1"
 
-        Dim batch As Batch = _standIn.CreateBatch(engine)
+        Dim batch As Batch = CreateBatch(engine)
 
         Dim lines = batch.InvoiceDataset.TransactionDetail
         Assert.Equal({"CONSULT", "DEFAULT", "SUPPORT-HOURS", "DEFAULT"}, lines.Select(Function(row) row.ItemNumber))
@@ -148,6 +142,6 @@ Public Class ConversionRuleTests
         Assert.Equal({1000D, 100D, 250D, 50D}, lines.Select(Function(row) row.Total))
         Assert.Equal("November consulting", lines(0).Description)
         Assert.Equal(100D, batch.InventoryDataset.PurchaseDetail(0).Cost)
-        Assert.Equal("Network cable", _standIn.CreateBatch(_standIn.NewEngine()).InventoryDataset.PurchaseDetail(0).Description)
+        Assert.Equal("Network cable", CreateBatch(NewEngine()).InventoryDataset.PurchaseDetail(0).Description)
     End Sub
 End Class

@@ -2,31 +2,25 @@
 ''' One test a job, each through WebRequestEngine or PSAInvoiceValidator as a caller uses them.
 ''' </summary>
 Public Class JobTests
-    Implements IDisposable
-
-    Private ReadOnly _standIn As New StandIn()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        _standIn.Dispose()
-    End Sub
+    Inherits StandInTest
 
     <Fact>
     Public Sub TestConnection_SignsInOnBothApiVersions_AndReportsAWrongPassword()
         For Each apiVersion As String In {"1.0", "2.5"}
-            Dim result As IWebRequestResult = _standIn.NewEngine(apiVersion).TestConnection(#11/10/2026#, "0")
+            Dim result As IWebRequestResult = NewEngine(apiVersion).TestConnection(#11/10/2026#, "0")
             Assert.False(result.IsError, result.ErrorMessage)
             Assert.Equal("425", result.XmlDoc.SelectSingleNode("/Transactions/Transaction/@DocumentNumber").Value)
             Assert.Equal(1, result.XmlDoc.DocumentElement.ChildNodes.Count)
         Next
 
-        Dim refused As IWebRequestResult = _standIn.NewEngine("1.0", "wrong").TestConnection(StandIn.ThruDate, "0")
+        Dim refused As IWebRequestResult = NewEngine("1.0", "wrong").TestConnection(ThruDate, "0")
         Assert.True(refused.IsError)
         Assert.Contains("Invalid username or password.", refused.ErrorMessage)
     End Sub
 
     <Fact>
     Public Sub TestGetInvoiceByInvoiceNumberConnection_ReturnsInvoice425()
-        Dim result As IWebRequestResult = _standIn.NewEngine("2.5").TestGetInvoiceByInvoiceNumberConnection(StandIn.ThruDate, "0")
+        Dim result As IWebRequestResult = NewEngine("2.5").TestGetInvoiceByInvoiceNumberConnection(ThruDate, "0")
 
         Assert.False(result.IsError, result.ErrorMessage)
         Assert.Equal("425", result.XmlDoc.DocumentElement.GetAttribute("DocumentNumber"))
@@ -34,7 +28,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub GetCreateBatch_FillsTheBatch_AndRejectsAReplyWithoutGLExport()
-        Dim result As BatchWebRequestResult = _standIn.NewEngine().GetCreateBatch(StandIn.ThruDate, "1", "B7", True, False, True, "0")
+        Dim result As BatchWebRequestResult = NewEngine().GetCreateBatch(ThruDate, "1", "B7", True, False, True, "0")
 
         Assert.False(result.IsError)
         Dim batch As Batch = result.Batch
@@ -45,36 +39,36 @@ Public Class JobTests
         Assert.Equal(2, batch.InvoiceDataset.Customer.Count)
         Assert.Equal(0, batch.ExpenseDataset.Expense.Count)
         Assert.Equal("PO-77", batch.InventoryDataset.PurchaseTransaction(0).DocumentNumber)
-        Assert.Equal(1, _standIn.CreateBatch(_standIn.NewEngine()).ExpenseDataset.Expense.Count)
+        Assert.Equal(1, CreateBatch(NewEngine()).ExpenseDataset.Expense.Count)
 
-        Dim refused As WebRequestEngine = _standIn.NewEngine("1.0", "wrong")
-        Dim failure = Assert.Throws(Of InvalidOperationException)(Function() refused.GetCreateBatch(StandIn.ThruDate, "1", "B7", True, True, True, "0"))
+        Dim refused As WebRequestEngine = NewEngine("1.0", "wrong")
+        Dim failure = Assert.Throws(Of InvalidOperationException)(Function() refused.GetCreateBatch(ThruDate, "1", "B7", True, True, True, "0"))
         Assert.Contains("Invalid username or password.", failure.Message)
     End Sub
 
     <Fact>
     Public Sub UpdateBatch_MarksEntriesPosted()
-        Dim engine As WebRequestEngine = _standIn.NewEngine()
-        Dim document As XmlDocument = engine.GetCreateBatch(StandIn.ThruDate, "1", "B7", True, False, False, "0").XmlDoc
+        Dim engine As WebRequestEngine = NewEngine()
+        Dim document As XmlDocument = engine.GetCreateBatch(ThruDate, "1", "B7", True, False, False, "0").XmlDoc
         Dim invoiceEntries As List(Of String) = document.SelectNodes("/GLExport/Transactions/*/@GLEntryRecID").Cast(Of XmlNode)().Select(Function(node) node.Value).ToList()
 
         Dim result As IWebRequestResult = engine.UpdateBatch("1", "B7", True, False, False, invoiceEntries)
 
         Assert.False(result.IsError, result.ErrorMessage)
         Assert.Equal("3", result.XmlDoc.DocumentElement.GetAttribute("Count"))
-        Dim later As Batch = _standIn.CreateBatch(engine)
+        Dim later As Batch = CreateBatch(engine)
         Assert.Equal(0, later.InvoiceDataset.Transaction.Count)
         Assert.Equal(1, later.InventoryDataset.PurchaseTransaction.Count)
     End Sub
 
     <Fact>
     Public Sub UpdateInvoicePaidAmount_IsRecorded_AndAnUnknownInvoiceIsAnError()
-        Dim engine As WebRequestEngine = _standIn.NewEngine()
+        Dim engine As WebRequestEngine = NewEngine()
 
         Dim result As IWebRequestResult = engine.UpdateInvoicePaidAmount("425", 1100.5D, #12/1/2026#)
 
         Assert.False(result.IsError, result.ErrorMessage)
-        Dim invoice As XmlElement = engine.TestGetInvoiceByInvoiceNumberConnection(StandIn.ThruDate, "0").XmlDoc.DocumentElement
+        Dim invoice As XmlElement = engine.TestGetInvoiceByInvoiceNumberConnection(ThruDate, "0").XmlDoc.DocumentElement
         Assert.Equal(1100.5D.ToString(), invoice.GetAttribute("PaidAmount"))
         Assert.Equal("2026-12-01", invoice.GetAttribute("DatePaid"))
 
@@ -86,7 +80,7 @@ Public Class JobTests
     <Fact>
     Public Sub PSAInvoiceValidator_FlagsInvalidRowsWithTheirCodes_AndPassesValidOnes()
         Dim invoices As New PSAInvoice()
-        Dim repository As IRepository = RepositoryProxy.Create("Customer C1", "Account 4-1000", "Item I1", "Job J1")
+        Dim repository As IRepository = RepositoryProxy.WithCodes("Customer C1", "Account 4-1000", "Item I1", "Job J1")
         Dim validator As New PSAInvoiceValidator()
         Dim line As String = "GLTypeID='SA' DocumentNumber='100' DocumentDate='2026-11-02' Description='Work' Memo='' CostAccountNumber='' InventoryAccountNumber='' "
 

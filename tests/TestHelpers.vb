@@ -1,10 +1,10 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The GL stand-in on a free loopback port, serving data/GLEXPORT.xml, and engines set up to talk
-''' to it as a caller would. Stopped on Dispose.
+''' Base of the tests that talk to the GL stand-in: each test gets its own, on a free loopback port,
+''' serving data/GLEXPORT.xml, and engines set up to talk to it as a caller would.
 ''' </summary>
-Public Class StandIn
+Public MustInherit Class StandInTest
     Implements IDisposable
 
     Public Shared ReadOnly ThruDate As Date = #11/30/2026#
@@ -25,7 +25,7 @@ Public Class StandIn
 
     Public Function NewEngine(Optional apiVersion As String = "1.0", Optional password As String = "secret") As WebRequestEngine
         Dim engine As New WebRequestEngine(New WebRequestSettings("admin", password, _server.Url, "velriren", "ptpass", "pubkey", "privkey", apiVersion))
-        engine.LoggerCore = log4net.LogManager.GetLogger(GetType(StandIn))
+        engine.LoggerCore = log4net.LogManager.GetLogger(GetType(StandInTest))
         engine.LoggerWriteXMLData = engine.LoggerCore
         engine.InvoiceSummaryOnly = "0"
         Return engine
@@ -56,14 +56,14 @@ Public Class RepositoryProxy
     Private _codes As HashSet(Of String)
     Private _failure As Exception
 
-    Public Shared Function Create(ParamArray codes As String()) As IRepository
+    Public Shared Function WithCodes(ParamArray codes As String()) As IRepository
         Dim repository As IRepository = DispatchProxy.Create(Of IRepository, RepositoryProxy)()
         CType(CObj(repository), RepositoryProxy)._codes = New HashSet(Of String)(codes)
         Return repository
     End Function
 
     Public Shared Function Failing(failure As Exception) As IRepository
-        Dim repository As IRepository = Create()
+        Dim repository As IRepository = WithCodes()
         CType(CObj(repository), RepositoryProxy)._failure = failure
         Return repository
     End Function

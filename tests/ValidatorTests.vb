@@ -5,7 +5,7 @@ Public Class ValidatorTests
 
     Private ReadOnly _invoices As New PSAInvoice()
     Private ReadOnly _validator As New PSAInvoiceValidator()
-    Private ReadOnly _repository As IRepository = RepositoryProxy.Create("Customer C1", "Supplier S1", "Employee E1", "Account 4-1000", "Item I1")
+    Private ReadOnly _repository As IRepository = RepositoryProxy.WithCodes("Customer C1", "Supplier S1", "Employee E1", "Account 4-1000", "Item I1")
     Private ReadOnly _offline As IRepository = RepositoryProxy.Failing(New InvalidOperationException("Accounting system offline"))
 
     Private Function Invoice(attributes As String, repository As IRepository, Optional addCustomerCards As Boolean = False) As PSAInvoice.TransactionRow
