@@ -55,7 +55,7 @@ Module Program
             entryIDs.Add(entry.GetAttribute("GLEntryRecID"))
         Next
         Report("UpdateBatch " & String.Join(",", entryIDs), engine.UpdateBatch("1", "B100", True, True, True, entryIDs))
-        batch = CreateBatch(engine, thruDate)
+        CreateBatch(engine, thruDate)
 
         If invoices.Transaction.Rows.Count > 0 Then
             Dim invoiceNumber As String = invoices.Transaction(0).DocumentNumber
