@@ -573,11 +573,11 @@ Public Class WebRequestEngine
         Return value.Trim()
     End Function
     ''' <summary>
-    ''' Formatted with the current culture, so the decimal separator follows the machine's regional
-    ''' settings, as in "12.5" or "12,5".
+    ''' Formatted with the invariant culture, so the decimal separator is a point, as in "12.5",
+    ''' whatever the machine's regional settings.
     ''' </summary>
     Private Function EncodeParameter(ByVal value As Decimal) As String
-        Return value.ToString()
+        Return value.ToString(System.Globalization.CultureInfo.InvariantCulture)
     End Function
 
     ''' <summary>

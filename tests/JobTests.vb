@@ -40,6 +40,7 @@ Public Class JobTests
         Assert.Equal(0, batch.ExpenseDataset.Expense.Count)
         Assert.Equal("PO-77", batch.InventoryDataset.PurchaseTransaction(0).DocumentNumber)
         Assert.Equal(1, CreateBatch(NewEngine()).ExpenseDataset.Expense.Count)
+        InCulture("de-DE", Sub() Assert.Equal(80D, CreateBatch(NewEngine()).ExpenseDataset.Expense(0).Total))
 
         Dim refused As WebRequestEngine = NewEngine("1.0", "wrong")
         Dim failure = Assert.Throws(Of InvalidOperationException)(Function() refused.GetCreateBatch(ThruDate, "1", "B7", True, True, True, "0"))
@@ -65,11 +66,12 @@ Public Class JobTests
     Public Sub UpdateInvoicePaidAmount_IsRecorded_AndAnUnknownInvoiceIsAnError()
         Dim engine As WebRequestEngine = NewEngine()
 
-        Dim result As IWebRequestResult = engine.UpdateInvoicePaidAmount("425", 1100.5D, #12/1/2026#)
+        Dim result As IWebRequestResult = Nothing
+        InCulture("de-DE", Sub() result = engine.UpdateInvoicePaidAmount("425", 1100.5D, #12/1/2026#))
 
         Assert.False(result.IsError, result.ErrorMessage)
         Dim invoice As XmlElement = engine.TestGetInvoiceByInvoiceNumberConnection(ThruDate, "0").XmlDoc.DocumentElement
-        Assert.Equal(1100.5D.ToString(), invoice.GetAttribute("PaidAmount"))
+        Assert.Equal("1100.5", invoice.GetAttribute("PaidAmount"))
         Assert.Equal("2026-12-01", invoice.GetAttribute("DatePaid"))
 
         Dim unknown As IWebRequestResult = engine.UpdateInvoicePaidAmount("999", 1D, #12/1/2026#)

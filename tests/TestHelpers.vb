@@ -41,6 +41,19 @@ Public MustInherit Class StandInTest
         Return engine.GetCreateBatch(ThruDate, "1", "B7", True, True, True, "0").Batch
     End Function
 
+    ''' <summary>
+    ''' Runs the action on a machine set to the culture named, e.g. "de-DE", whose decimal separator is a comma.
+    ''' </summary>
+    Public Shared Sub InCulture(name As String, action As Action)
+        Dim culture As Globalization.CultureInfo = Globalization.CultureInfo.CurrentCulture
+        Globalization.CultureInfo.CurrentCulture = New Globalization.CultureInfo(name)
+        Try
+            action()
+        Finally
+            Globalization.CultureInfo.CurrentCulture = culture
+        End Try
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         _server.Stop()
     End Sub

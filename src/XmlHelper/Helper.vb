@@ -110,10 +110,10 @@ Public Class Helper
 
                         ElseIf oChildNode.Value.Contains("%") Then
                             ' divide the number by 100
-                            value = (Convert.ToDecimal(oChildNode.Value.Replace("%", String.Empty)) / 100D)
+                            value = (Convert.ToDecimal(oChildNode.Value.Replace("%", String.Empty), provider) / 100D)
 
                         Else
-                            value = Convert.ToDecimal(oChildNode.Value)
+                            value = Convert.ToDecimal(oChildNode.Value, provider)
                         End If
 
                     Case GetType(Boolean).Name
