@@ -1583,7 +1583,7 @@ Public Class WebRequestEngine
                         .GLTypeID = rowOffSet.GLTypeID
 
                         .Memo = rowOffSet.Memo
-                        .Total = rowExpenseTransaction.Total
+                        .Total = If(.IsNull("Total"), rowExpenseTransaction.Total, .Total)
                         .CompanyName = rowExpense.CompanyName
                         .CompanyAdvance = rowExpense.CompanyAdvance
                         .CompanyAccountNumber = rowExpense.CompanyAccountNumber

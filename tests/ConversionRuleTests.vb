@@ -92,7 +92,7 @@ Public Class ConversionRuleTests
         Assert.StartsWith("Expenses for ", report.Memo)
         Dim detail As PSAExpense.ExpenseDetailRow = reports.ExpenseDetail(1)
         Assert.Equal("2001,2102", detail.GLEntryRecID)
-        Assert.Equal(80D, detail.Total)
+        Assert.Equal({30D, 50D}, reports.ExpenseDetail.Select(Function(row) row.Total))
         Assert.Equal("ACME02", detail.CompanyAccountNumber)
         Assert.Equal("6-1300", detail.AccountNumber)
     End Sub
