@@ -21,7 +21,7 @@ Public Class PSAInvoiceValidator
         End If
 
         If oTransaction.IsPaymentTermNotFound Then
-            errMessages.AppendLine(String.Format("ERRT002::{0}::No Payment Term found'" & oTransaction.BillingTerms & "' not found on Payment Term Mapping List.", oTransaction.Description))
+            errMessages.AppendLine(String.Format("ERRT002::{0}::No Payment Term found'{1}' not found on Payment Term Mapping List.", oTransaction.Description, oTransaction.BillingTerms))
         End If
 
         If oTransaction.hasDuplicateCustomer Then
