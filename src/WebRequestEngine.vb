@@ -1170,7 +1170,6 @@ Public Class WebRequestEngine
                     rowTransaction.IsCardIDTrancated = True
                 Else
                     rowTransactionDetail.ItemNumber = objMyobInventoryItem.ItemNumber
-                    rowTransaction.IsCardIDTrancated = False
                 End If
 
                 If objMyobInventoryItem.Description <> String.Empty Then
@@ -1748,7 +1747,6 @@ Public Class WebRequestEngine
                     PSAPurchaseTransactionRow.IsCardIDTrancated = True
                 Else
                     PSAPurchaseDetailRow.ItemNumber = objPurchaseItem.ItemNumber
-                    PSAPurchaseTransactionRow.IsCardIDTrancated = False
                 End If
 
                 If objPurchaseItem.Description <> String.Empty Then
