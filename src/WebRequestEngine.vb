@@ -395,7 +395,6 @@ Public Class WebRequestEngine
     Public Function UpdateBatch(ByVal oGLInterfaceID As String, ByVal oGLBatchID As String, ByVal oExportInvoices As Boolean, ByVal oExportExpenses As Boolean, ByVal oExportInventory As Boolean, ByVal GLEntryRecIDList As List(Of String)) As IWebRequestResult
 
         Dim MethodName As String = "UpdateBatch"
-        Dim OUpdateBatchResult As String = String.Empty
         ' Parameters are built before the Try, so a Nothing ID or list throws to the caller.
         ' Errors from the call itself come back as ErrorMessage.
         Dim oParams As Dictionary(Of String, String) = BuildParameterUpdateBatch(oGLInterfaceID, oGLBatchID, oExportInvoices, oExportExpenses, oExportInventory, GLEntryRecIDList)
@@ -425,14 +424,13 @@ Public Class WebRequestEngine
         Dim GLExportInfo As GLExportInfo
         Dim oPSAInventory As PSAInventory
         Dim MethodName As String = "CreateBatch"
-        Dim oBatchWebRequestResult As BatchWebRequestResult = Nothing
         Dim oParams As Dictionary(Of String, String) = BuildParameterCreateBatch(oThruDate, oGLInterfaceID, oGLBatchID, oExportInvoices, oExportExpenses, oExportInventory, oOwnerLevel)
 
         ' call VelriRen and validate 
-        Dim IWebRequestResult As IWebRequestResult = CallMessage(MethodName, oParams)
-        Dim res As XmlHelper.ApiValidationResult = XmlHelper.Helper.ValidateXmlFormat(IWebRequestResult.XmlDoc)
+        Dim oIWebRequestResult As IWebRequestResult = CallMessage(MethodName, oParams)
+        Dim res As XmlHelper.ApiValidationResult = XmlHelper.Helper.ValidateXmlFormat(oIWebRequestResult.XmlDoc)
         If res.IsValid = False Then Throw New InvalidOperationException(res.Message)
-        Doc = IWebRequestResult.XmlDoc
+        Doc = oIWebRequestResult.XmlDoc
 
         'Added for debug purposes
         If _LoadFromPath.Length > 0 Then
@@ -464,10 +462,8 @@ Public Class WebRequestEngine
             Next
             sb.Append("API HEADERS- " + sbHeaders.ToString() + Environment.NewLine)
             sb.Append("****************************XML***********************************************" + Environment.NewLine)
-            sb.Append(Doc.InnerXml.ToString() + Environment.NewLine)
-            Dim newExcept As New Exception(sb.ToString())
-
-            Throw newExcept
+            sb.Append(Doc.InnerXml + Environment.NewLine)
+            Throw New Exception(sb.ToString())
         End If
 
         ' Replaces the Export flags read from the GLExport attributes with the caller's choices.
@@ -481,8 +477,7 @@ Public Class WebRequestEngine
         PSAExpense = ConvertExpensesXmlToDataSet(Doc)
         oPSAInventory = ConvertPurchaseXmlToDataSet(Doc)
 
-        oBatchWebRequestResult = New BatchWebRequestResult(Doc, PSAInvoice, PSAExpense, oPSAInventory, GLExportInfo)
-        Return oBatchWebRequestResult
+        Return New BatchWebRequestResult(Doc, PSAInvoice, PSAExpense, oPSAInventory, GLExportInfo)
     End Function
 #End Region
 
@@ -497,9 +492,8 @@ Public Class WebRequestEngine
         ' while transport errors come back as ErrorMessage.
         Dim oParams As Dictionary(Of String, String) = BuildParameterUpdateInvoicePayment(InvoiceNumber, PaidAmount, DatePaid)
 
-        ' call VelriRen and validate 
-        Dim IWebRequestResult As IWebRequestResult = CallMessage(MethodName, oParams)
-        Return IWebRequestResult
+        ' call VelriRen
+        Return CallMessage(MethodName, oParams)
     End Function
 
 #End Region
@@ -527,7 +521,7 @@ Public Class WebRequestEngine
     End Function
 #End Region
 
-#Region " BuildParamenterCreateBatch() "
+#Region " BuildParameterCreateBatch() "
     Private Function BuildParameterCreateBatch(ByVal oThruDate As DateTime, ByVal oGLInterfaceID As String, ByVal oGLBatchID As String, ByVal oExportInvoices As Boolean, ByVal oExportExpenses As Boolean, ByVal oExportInventory As Boolean, ByVal oOwnerLevel As String) As Dictionary(Of String, String)
         Dim ReturnDictionary As New Dictionary(Of String, String)
 
@@ -618,9 +612,6 @@ Public Class WebRequestEngine
     ''' </summary>
     Private Function CallMessage_1_0(ByVal methodName As String, ByVal parameters As IDictionary) As IWebRequestResult
 
-        Const TokenHeaderName As String = "cw-app-id"
-        Const TokenHeaderValue As String = "YOUR-APP-ID"
-
         If String.IsNullOrEmpty(methodName.Trim()) Then
             Throw New ArgumentNullException("methodName")
         End If
@@ -645,8 +636,6 @@ Public Class WebRequestEngine
         End If
 
         LoggerWriteXMLData.Debug("CallMessage")
-
-        Dim oIWebRequestResult As New WebRequestResultBase()
 
         Dim oDocument As New XmlDocument()
         oDocument.XmlResolver = Nothing
@@ -824,9 +813,7 @@ Public Class WebRequestEngine
 
         ' The result carries the current token, which is how GetClientToken reads it back through
         ' ClientToken.
-        oIWebRequestResult = New WebRequestResultBase(oDocument, oPsaError, _ClientToken)
-
-        Return oIWebRequestResult
+        Return New WebRequestResultBase(oDocument, oPsaError, _ClientToken)
     End Function
 
 #End Region
@@ -838,9 +825,6 @@ Public Class WebRequestEngine
     ''' </summary>
     Private Function CallMessage_2_5(ByVal methodName As String, ByVal parameters As IDictionary) As IWebRequestResult
 
-        Const TokenHeaderName As String = "cw-app-id"
-        Const TokenHeaderValue As String = "YOUR-APP-ID"
-
         If String.IsNullOrEmpty(methodName.Trim()) Then
             Throw New ArgumentNullException("methodName")
         End If
@@ -850,7 +834,6 @@ Public Class WebRequestEngine
         End If
 
         LoggerWriteXMLData.Debug("CallMessage")
-        Dim oIWebRequestResult As New WebRequestResultBase()
 
         Dim oDocument As New XmlDocument()
         oDocument.XmlResolver = Nothing
@@ -859,8 +842,6 @@ Public Class WebRequestEngine
         If Not Uri.StartsWith("https://") AndAlso Not Uri.StartsWith("http://") Then
             Uri = String.Concat("https://", Uri)
         End If
-
-        Dim d As Int32 = 0
 
         Try
             ' On this path the URI carries no credentials, so the full URI is logged.
@@ -993,9 +974,7 @@ Public Class WebRequestEngine
         End If
 
         ' _ClientToken is not assigned on this path; the result carries its current value.
-        oIWebRequestResult = New WebRequestResultBase(oDocument, oPsaError, _ClientToken)
-
-        Return oIWebRequestResult
+        Return New WebRequestResultBase(oDocument, oPsaError, _ClientToken)
     End Function
 
 #End Region
@@ -1033,7 +1012,6 @@ Public Class WebRequestEngine
         Dim ExportExpense As Boolean
         Dim ExportInventory As Boolean
         Dim GLBatchID As String
-        Dim GLExport As GLExportInfo = Nothing
 
         If oRootXmlNode Is Nothing Then
             Return Nothing
@@ -1052,8 +1030,7 @@ Public Class WebRequestEngine
         ExportExpense = Convert.ToBoolean(oRootXmlNode.Attributes("ExportExpenses").Value)
         ExportInventory = Convert.ToBoolean(oRootXmlNode.Attributes("ExportInventory").Value)
         GLBatchID = oRootXmlNode.Attributes("GLBatchID").Value
-        GLExport = New GLExportInfo(CogsOption, SalesTaxOption, SalesTaxGroupsOption, InventoryPostOption, ExpenseAsBillOption, ExpenseSummaryOption, ExportInvoices, ExportExpense, ExportInventory, GLBatchID)
-        Return GLExport
+        Return New GLExportInfo(CogsOption, SalesTaxOption, SalesTaxGroupsOption, InventoryPostOption, ExpenseAsBillOption, ExpenseSummaryOption, ExportInvoices, ExportExpense, ExportInventory, GLBatchID)
     End Function
 
 #End Region
@@ -1086,17 +1063,15 @@ Public Class WebRequestEngine
 
         If IsNothing(oXmlTransactionNodes) Then Return PSAInvoice
 
-        Dim gvVariant As Integer = oXmlTransactionNodes.Count
         ' VB array bounds are upper bounds, so this allocates Count+1 by 2 by 2 by 2 slots. Each
         ' transaction uses four slots at index TransactionCount: its document number, the recorded
         ' customer name, and the two duplicate flags as "True" or "False". Example: 3 transactions
         ' give indices 0 to 3, of which 0 to 2 are used.
-        Dim arrTransType(gvVariant, 1, 1, 1) As String
+        Dim arrTransType(oXmlTransactionNodes.Count, 1, 1, 1) As String
         Dim TransactionCount As Integer = 0
 
         For Each oXmlTransactionNode As XmlNode In oXmlTransactionNodes
 
-            Dim bIsDuplicateCustomer As Boolean = False
             Dim iDetailLineCount As Integer = 0
             Dim rowTransaction As PSAInvoice.TransactionRow = PSAInvoice.Transaction.NewTransactionRow()
             Dim sAccountNumber As String
@@ -1116,10 +1091,9 @@ Public Class WebRequestEngine
                 End If
             End If
 
-            sAccountNumber = rowTransaction.CompanyAccountNumber
             ' Holds the account number before the 15-character cut. The duplicate-customer scan
             ' below compares it with the Customers AccountNumber attribute, which is never cut.
-            Dim sDocumentNumber_Original As String = rowTransaction.CompanyAccountNumber
+            sAccountNumber = rowTransaction.CompanyAccountNumber
             ' Account numbers longer than 15 characters are cut to 15 only when IsTruncateCardId
             ' is set. Example: a 17-character number keeps its first 15 characters.
             If sAccountNumber.Length > 15 AndAlso IsTruncateCardId = True Then
@@ -1215,7 +1189,7 @@ Public Class WebRequestEngine
 
             'READ TRANSACTION INFO "CustomerNumber"
             Dim bIsDuplicateCustomerIncreased As Boolean = False
-            Dim bIsDuplicateVendorIncreased As Boolean = False
+            Dim bIsDuplicateScanDone As Boolean = False
             Dim bFirstDuplicateCustomerAlreadyDetected = False
 
             Dim sDuplicateCustomerName As String = String.Empty
@@ -1243,10 +1217,10 @@ Public Class WebRequestEngine
                         ' With an empty account number the inner scan is skipped. The name stays
                         ' plain, the customer-duplicate flag stays True and the outer scan goes
                         ' on.
-                        If Not String.IsNullOrEmpty(sDocumentNumber_Original) Then
+                        If Not String.IsNullOrEmpty(sAccountNumber) Then
                             bIsDuplicateCustomerIncreased = False
                             bFirstDuplicateCustomerAlreadyDetected = False
-                            bIsDuplicateVendorIncreased = False
+                            bIsDuplicateScanDone = False
 
                             Dim sDuplicateName = rowTransaction(sRequiredField).ToString()
 
@@ -1256,8 +1230,8 @@ Public Class WebRequestEngine
                                 Else
                                     sOldGroupingAccountNumber = oXmlCustomerNode2.Attributes("AccountNumber").Value
 
-                                    If oXmlCustomerNode2.Attributes(sRequiredField).Value = sDuplicateName AndAlso sDocumentNumber_Original = sOldGroupingAccountNumber Then
-                                        sDuplicateCustomerName = sDuplicateName + "-" + sDocumentNumber_Original
+                                    If oXmlCustomerNode2.Attributes(sRequiredField).Value = sDuplicateName AndAlso sAccountNumber = sOldGroupingAccountNumber Then
+                                        sDuplicateCustomerName = sDuplicateName + "-" + sAccountNumber
 
                                         ' Two nodes that match both name and account number set
                                         ' hasDuplicateCustomer on the row and leave the
@@ -1271,7 +1245,7 @@ Public Class WebRequestEngine
                                         End If
                                     End If
 
-                                    If bIsDuplicateVendorIncreased Then
+                                    If bIsDuplicateScanDone Then
                                         Exit For
                                     End If
                                 End If
@@ -1280,12 +1254,12 @@ Public Class WebRequestEngine
 
                             ' Set after the inner scan so the outer scan stops at the second name
                             ' match.
-                            bIsDuplicateVendorIncreased = True
+                            bIsDuplicateScanDone = True
 
                         End If
                     End If
 
-                    If bIsDuplicateVendorIncreased Then
+                    If bIsDuplicateScanDone Then
                         Exit For
                     End If
                 End If
@@ -1341,7 +1315,7 @@ Public Class WebRequestEngine
             Dim CustCount As Integer = 0
             Dim sDuplicateCustomerName As String = String.Empty
             Dim hasDuplicateByCustomer As String = String.Empty
-            Dim hasDuplicateByVendor As String = String.Empty
+            Dim hasDuplicateGrouping As String = String.Empty
 
             Dim CustomerRow As PSAInvoice.CustomerRow = PSAInvoice.Customer.NewCustomerRow
 
@@ -1349,7 +1323,7 @@ Public Class WebRequestEngine
                 If arrTransType(CustCount, 0, 0, 0) = sFullKeyName Then
                     sDuplicateCustomerName = arrTransType(CustCount, 1, 0, 0)
                     hasDuplicateByCustomer = arrTransType(CustCount, 1, 1, 0)
-                    hasDuplicateByVendor = arrTransType(CustCount, 1, 1, 1)
+                    hasDuplicateGrouping = arrTransType(CustCount, 1, 1, 1)
                     Exit For
                 End If
             Next
@@ -1362,7 +1336,7 @@ Public Class WebRequestEngine
                 XmlHelper.Helper.FillDataRowFromNode(CustomerRow, oXmlCustomerNode)
                 Dim sActualFullCustomerName As String = String.Empty
                 'EDI-1512 Use Company Name plus account number if there two duplicate record.
-                If (hasDuplicateByCustomer.ToLower() = "true" Or (hasDuplicateByVendor.ToLower = "true" AndAlso Not IsNothing(CustomerRow.AccountNumber))) Then
+                If (hasDuplicateByCustomer.ToLower() = "true" Or (hasDuplicateGrouping.ToLower = "true" AndAlso Not IsNothing(CustomerRow.AccountNumber))) Then
                     sActualFullCustomerName = CustomerRow.CompanyName + "-" + CustomerRow.AccountNumber
                 Else
                     'Only company name because there is no duplicate name.
@@ -1715,8 +1689,7 @@ Public Class WebRequestEngine
                 PSAPurchaseTransactionRow.IsFreightTaxable = False
                 oPSAInventory.PurchaseTransaction.Rows.Add(PSAPurchaseTransactionRow)
             Else
-                Dim gvPSAPurchaseTransactionRow As PSAInventory.PurchaseTransactionRow = FindRowPSAPurchaseTransaction
-                gvPSAPurchaseTransactionRow.Total = gvPSAPurchaseTransactionRow.Total + PSAPurchaseTransactionRow.Total
+                FindRowPSAPurchaseTransaction.Total = FindRowPSAPurchaseTransaction.Total + PSAPurchaseTransactionRow.Total
                 PSAPurchaseTransactionRow = FindRowPSAPurchaseTransaction
             End If
 
@@ -1809,12 +1782,12 @@ Public Class WebRequestEngine
             Dim WhereFilterRowVendor = From a In oPSAInventory.Vendor Where a.KeyName = rowVendor.KeyName Select a
             Dim FindRowVendor As PSAInventory.VendorRow = WhereFilterRowVendor.FirstOrDefault
             If FindRowVendor Is Nothing Then
-                For Each rowExpenseTransaction As PSAInventory.PurchaseTransactionRow In oPSAInventory.PurchaseTransaction.Rows
+                For Each rowPurchaseTransaction As PSAInventory.PurchaseTransactionRow In oPSAInventory.PurchaseTransaction.Rows
                     ' Only purchase rows not yet linked through Vendor_PurchaseTransaction are
                     ' considered.
-                    If (rowExpenseTransaction.GetParentRows("Vendor_PurchaseTransaction").Count = 0) Then
-                        If rowExpenseTransaction("KeyName").ToString() = rowVendor.KeyName Then
-                            rowVendor.SetParentRow(rowExpenseTransaction)
+                    If (rowPurchaseTransaction.GetParentRows("Vendor_PurchaseTransaction").Count = 0) Then
+                        If rowPurchaseTransaction("KeyName").ToString() = rowVendor.KeyName Then
+                            rowVendor.SetParentRow(rowPurchaseTransaction)
                         End If
                     End If
                 Next

@@ -56,14 +56,13 @@ Public Class Helper
             Throw New ArgumentNullException("oNode")
         End If
 
-        Dim xsTabSign = vbTab
         Dim provider As System.Globalization.CultureInfo = System.Globalization.CultureInfo.InvariantCulture
 
         For Each oChildNode As XmlAttribute In oNode.Attributes
 
             ' Tabs are stripped from the source attribute itself, not just from the copy.
             If oChildNode.Value <> String.Empty Then
-                oChildNode.Value = oChildNode.Value.Replace(xsTabSign, String.Empty)
+                oChildNode.Value = oChildNode.Value.Replace(vbTab, String.Empty)
 
             End If
 
@@ -74,7 +73,7 @@ Public Class Helper
                 ' Int32, Decimal or Boolean throws, so a new column type needs a case here.
                 Select Case oDataRow.Table.Columns(oChildNode.Name).DataType.Name
                     Case GetType(String).Name
-                        value = oChildNode.Value.ToString
+                        value = oChildNode.Value
 
                     Case GetType(DateTime).Name
                         ' Tries the date-only form first, then month/day/year with a 12-hour time.
