@@ -481,7 +481,7 @@ Public Class WebRequestEngine
     End Function
 #End Region
 
-#Region " UpdateSingleInvoice "
+#Region " UpdateInvoicePaidAmount() "
     ''' <summary>
     ''' Expected return value for this is an XmlDocument.
     ''' </summary>
